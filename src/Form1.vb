@@ -27,9 +27,9 @@ Public Class Form1
     End Sub
 
     Private Sub ButTaxExpense_Click(sender As System.Object, e As System.EventArgs) Handles ButTaxExpense.Click
-        ' A zero salary counts as not entered. Non-numeric text never gets here, because the
-        ' TextChanged handler resets it to 0.
-        If TxtNominalSalary.Text <> 0 Then
+        ' A zero or empty salary counts as not entered. The box starts empty, and its
+        ' TextChanged handler runs only once something is typed.
+        If Val(TxtNominalSalary.Text) <> 0 Then
             ' Taxable starts as 90% of the nominal salary and is recomputed on every click, so
             ' nothing carries over between calculations. For example, a salary of 1,000,000 gives
             ' 900,000 before allowances.

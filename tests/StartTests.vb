@@ -1,3 +1,6 @@
+' The tests share Application.OpenForms, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class StartTests
 
     <Fact>
