@@ -33,7 +33,7 @@ Public Class Form1
             ' Taxable starts as 90% of the nominal salary and is recomputed on every click, so
             ' nothing carries over between calculations. For example, a salary of 1,000,000 gives
             ' 900,000 before allowances.
-            Taxable = Val(TxtNominalSalary.Text) * 0.9
+            Taxable = CDbl(TxtNominalSalary.Text) * 0.9
             ' These comparisons must match the designer Items strings exactly, or no branch is
             ' taken and only the error message shows.
             If CobGender.SelectedItem = "ذكر" Then
