@@ -2,7 +2,7 @@ Public Class Form1
 
     Public Taxable As Double
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNominalSalary.TextChanged
+    Private Sub TxtNominalSalary_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNominalSalary.TextChanged
         If Not IsNumeric(TxtNominalSalary.Text) Then
             MsgBox("يجب ادخال قيمة رقمية", MsgBoxStyle.Critical, "تنبيه")
             ' Setting Text here raises TextChanged again. The value 0 is numeric, so it stops
